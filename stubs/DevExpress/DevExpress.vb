@@ -87,6 +87,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItem
         Inherits Component
         Implements ISupportInitialize
+        Public Property Name As String
         Public Property AutoHeight As Boolean
         Public ReadOnly Property Buttons As New List(Of Controls.EditorButton)
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -132,6 +133,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A Button whose ImageList may be an ImageList or an ImageCollection.</summary>
     Public Class SimpleButton
         Inherits Button
+        Public Property ToolTip As String
         Public ReadOnly Property Appearance As New Utils.AppearanceObject
         Public ReadOnly Property ImageOptions As ImageOptions
             Get
@@ -150,7 +152,6 @@ Namespace DevExpress.XtraEditors
     End Class
     Public Class SplitContainerControl
         Inherits SplitContainer
-        Implements ISupportInitialize
         Public Property Horizontal As Boolean
             Get
                 Return Orientation = Orientation.Vertical
@@ -170,10 +171,6 @@ Namespace DevExpress.XtraEditors
                 End Try
             End Set
         End Property
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 End Namespace
 
@@ -251,6 +248,7 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum DetailMode
+        [Default]
         Classic
         Embedded
     End Enum
