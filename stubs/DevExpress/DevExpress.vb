@@ -35,6 +35,19 @@ Namespace DevExpress.Utils
     End Class
     Public Class ImageCollectionStreamer
     End Class
+    ''' <summary>The images of an ImageCollection; naming an image that the streamer did not bring adds a blank one.</summary>
+    Public Class ImageCollectionImages
+        Private ReadOnly mList As ImageList
+        Public Sub New(list As ImageList)
+            mList = list
+        End Sub
+        Public Sub SetKeyName(index As Integer, name As String)
+            While mList.Images.Count <= index
+                mList.Images.Add(New Bitmap(16, 16))
+            End While
+            mList.Images.SetKeyName(index, name)
+        End Sub
+    End Class
     ''' <summary>Holds images by index, as an ImageList does.</summary>
     Public Class ImageCollection
         Inherits Component
@@ -47,11 +60,7 @@ Namespace DevExpress.Utils
         End Sub
         Public Property ImageStream As ImageCollectionStreamer
         Public Property TransparentColor As Color
-        Public ReadOnly Property Images As ImageList.ImageCollection
-            Get
-                Return mList.Images
-            End Get
-        End Property
+        Public ReadOnly Property Images As New ImageCollectionImages(mList)
         Public ReadOnly Property List As ImageList
             Get
                 Return mList
