@@ -9,8 +9,8 @@ Imports ESS.Bussines
 Public Class frmESS_Dialog
     Inherits Form
     Protected clsDM As New DanhMuc_Bussines
-    Protected grcDanhSach As New GridControl
-    Protected grvDanhSach As New GridView
+    Friend grcDanhSach As New GridControl
+    Friend grvDanhSach As New GridView
     Protected pnlLenh As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 36, .FlowDirection = FlowDirection.RightToLeft, .BackColor = Color.Transparent}
     Protected WithEvents cmdClose As New SimpleButton With {.Text = "Thoát", .Name = "cmdClose"}
 

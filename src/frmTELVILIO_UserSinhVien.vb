@@ -148,7 +148,7 @@ Public Class frmTELVILIO_UserSinhVien
                 Dim wc As New System.Net.WebClient()
                 wc.Credentials = New System.Net.NetworkCredential("ftpuser", "<FTP_PASSWORD>")
 
-                Dim uriString As String = "ftp://203.0.113.5/TELVILIOStuMan/Newtonsoft.Json.dll"
+                Dim uriString As String = System.Configuration.ConfigurationManager.AppSettings("UrlFTP_Json")
 
                 Dim bytes() As Byte = wc.DownloadData(uriString)
                 Try

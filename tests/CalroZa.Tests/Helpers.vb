@@ -38,7 +38,12 @@ Public Module Helpers
 
     ''' <summary>Runs a handler of the screen, as its control's event would.</summary>
     Public Sub Run(obj As Object, name As String, ParamArray args() As Object)
-        obj.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(obj, If(args.Length = 0, {Nothing, EventArgs.Empty}, args))
+        Dim t As Type = obj.GetType()
+        While t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance) Is Nothing
+            t = t.BaseType
+        End While
+        Dim m As MethodInfo = t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        m.Invoke(obj, If(m.GetParameters().Length = 0, Nothing, If(args.Length = 0, {Nothing, EventArgs.Empty}, args)))
         Application.DoEvents()
     End Sub
 

@@ -1,0 +1,53 @@
+' The student accounts screen: class tree, student list, passwords.
+Imports CalroZa
+
+<TestFixture>
+Public Class SinhVienTests
+    <SetUp>
+    Public Sub SetUp()
+        ResetDatabase()
+    End Sub
+
+    Private Function Node(f As frmTELVILIO_UserSinhVien, ParamArray path() As Integer) As TreeNode
+        Dim n As TreeNode = f.trvLop.trvLop.Nodes(path(0))
+        For Each i As Integer In path.Skip(1)
+            n = n.Nodes(i)
+        Next
+        Return n
+    End Function
+
+    <Test>
+    Public Sub Tree_GroupsTheUsersClasses_AndANodeListsItsStudents()
+        Dim f = Open(New frmTELVILIO_UserSinhVien)
+        Assert.AreEqual(1, f.trvLop.trvLop.Nodes.Count)
+        Assert.AreEqual("Khoá: 15", Node(f, 0, 0).Text)
+        Assert.AreEqual({"C.Ngành: Công nghệ phần mềm", "C.Ngành: Tài chính ngân hàng"}, Node(f, 0, 0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+        f.trvLop.trvLop.SelectedNode = Node(f, 0, 0, 0, 0)
+        Assert.AreEqual("TỔNG SỐ SINH VIÊN: 2", f.grvDanhSach.ViewCaption)
+        f.chkLoadAll.Checked = True
+        Assert.AreEqual("TỔNG SỐ SINH VIÊN: 3", f.grvDanhSach.ViewCaption)
+        f.trvLop.trvLop.SelectedNode = Node(f, 0, 0)
+        Assert.AreEqual(4, f.grvDanhSach.RowCount)
+    End Sub
+
+    <Test>
+    Public Sub Passwords_AreMadeSavedAndReset()
+        Dim f = Open(New frmTELVILIO_UserSinhVien)
+        f.trvLop.trvLop.SelectedNode = Node(f, 0, 0, 0, 0)
+        f.chkMa_sv.Checked = True
+        f.chkNgay_sinh.Checked = True
+        Run(f, "cmdCreate_Click")
+        Assert.AreEqual({"SV00112052003", ""}, Rows(f.grcDanhSach).Cast(Of DataRowView).Select(Function(r) r("Mat_khau_moi").ToString).ToArray())
+        f.chkNgay_sinh.Checked = False
+        Rows(f.grcDanhSach)(1)("Active") = True
+        Run(f, "cmdCreate_Click")
+        Run(f, "cmdSave_Click")
+        Assert.AreEqual("SV002", Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=2"))
+        Assert.AreEqual(True, Scalar("SELECT Active FROM STU_DanhSach WHERE ID_sv=2"))
+        Rows(f.grcDanhSach)(0)("Chon") = True
+        Run(f, "cmdReset_Click")
+        Assert.AreEqual("Reset mật khẩu cho 1 sinh viên thành công !", Messages.Last())
+        Assert.AreEqual("SV001", Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=1"))
+        Assert.AreEqual("cuong@mail.test", Scalar("SELECT Email FROM STU_DanhSach WHERE ID_sv=1"))
+    End Sub
+End Class
