@@ -322,6 +322,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
             g.MultiSelect = OptionsSelection.MultiSelect
             g.DataSource = DataSource
+            ' Mono's DataGridView leaves the current row unpainted when its data changes in code.
+            If mTable IsNot Nothing Then RemoveHandler mTable.ColumnChanged, AddressOf OnColumnChanged
+            mTable = table
+            If mTable IsNot Nothing Then AddHandler mTable.ColumnChanged, AddressOf OnColumnChanged
+        End Sub
+        Private mTable As DataTable
+        Private Sub OnColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+            If GridControl IsNot Nothing Then GridControl.Grid.Invalidate()
         End Sub
     End Class
 End Namespace
