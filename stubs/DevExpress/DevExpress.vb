@@ -323,12 +323,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             g.MultiSelect = OptionsSelection.MultiSelect
             g.DataSource = DataSource
             ' Mono's DataGridView leaves the current row unpainted when its data changes in code.
-            If mTable IsNot Nothing Then RemoveHandler mTable.ColumnChanged, AddressOf OnColumnChanged
             mTable = table
-            If mTable IsNot Nothing Then AddHandler mTable.ColumnChanged, AddressOf OnColumnChanged
         End Sub
-        Private mTable As DataTable
-        Private Sub OnColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+        Private WithEvents mTable As DataTable
+        Private Sub mTable_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs) Handles mTable.ColumnChanged
             If GridControl IsNot Nothing Then GridControl.Grid.Invalidate()
         End Sub
     End Class
