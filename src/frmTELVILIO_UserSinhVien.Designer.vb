@@ -223,6 +223,8 @@ Partial Class frmTELVILIO_UserSinhVien
         Me.GridColumn2.FieldName = "Chon"
         Me.GridColumn2.MinWidth = 30
         Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 7
         Me.GridColumn2.Width = 79
         '
         'colSTT

@@ -188,7 +188,7 @@ Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits UserControl
         Implements ISupportInitialize
-        Friend ReadOnly Grid As New DataGridView
+        Friend WithEvents Grid As New DataGridView
         Private mMainView As Views.Base.BaseView
         Public ReadOnly Property ViewCollection As New List(Of Views.Base.BaseView)
         Public ReadOnly Property RepositoryItems As New List(Of XtraEditors.Repository.RepositoryItem)
@@ -224,6 +224,11 @@ Namespace DevExpress.XtraGrid
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If mMainView IsNot Nothing Then mMainView.Bind()
+        End Sub
+        ''' <summary>Posts the current row's edits to the source when the focus leaves the grid, as a grid view does.</summary>
+        Private Sub Grid_Leave(sender As Object, e As EventArgs) Handles Grid.Leave
+            Grid.EndEdit()
+            If Grid.DataSource IsNot Nothing Then Grid.BindingContext(Grid.DataSource).EndCurrentEdit()
         End Sub
     End Class
 End Namespace
