@@ -188,7 +188,7 @@ Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits UserControl
         Implements ISupportInitialize
-        Friend WithEvents Grid As New DataGridView
+        Friend ReadOnly Grid As New DataGridView
         Private mMainView As Views.Base.BaseView
         Public ReadOnly Property ViewCollection As New List(Of Views.Base.BaseView)
         Public ReadOnly Property RepositoryItems As New List(Of XtraEditors.Repository.RepositoryItem)
@@ -202,6 +202,7 @@ Namespace DevExpress.XtraGrid
             Grid.RowHeadersWidth = 24
             Controls.Add(Grid)
             Controls.Add(CaptionLabel)
+            AddHandler Grid.Leave, AddressOf Grid_Leave
         End Sub
         Public Property MainView As Views.Base.BaseView
             Get
@@ -226,8 +227,7 @@ Namespace DevExpress.XtraGrid
             If mMainView IsNot Nothing Then mMainView.Bind()
         End Sub
         ''' <summary>Posts the current row's edits to the source when the focus leaves the grid, as a grid view does.</summary>
-        Private Sub Grid_Leave(sender As Object, e As EventArgs) Handles Grid.Leave
-            Grid.EndEdit()
+        Private Sub Grid_Leave(sender As Object, e As EventArgs)
             If Grid.DataSource IsNot Nothing Then Grid.BindingContext(Grid.DataSource).EndCurrentEdit()
         End Sub
     End Class

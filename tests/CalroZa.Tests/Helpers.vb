@@ -55,6 +55,17 @@ Public Module Helpers
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Ticks the check box in the named column of row i as a click does under Mono: the row stays in edit.</summary>
+    Public Sub Tick(grc As DevExpress.XtraGrid.GridControl, i As Integer, column As String)
+        Dim g As DataGridView = Field(Of DataGridView)(grc, "Grid")
+        g.Select()
+        g.CurrentCell = g.Rows(i).Cells(column)
+        Dim row As DataRowView = CType(g.CurrentRow.DataBoundItem, DataRowView)
+        row.BeginEdit()
+        row(g.CurrentCell.OwningColumn.DataPropertyName) = True
+        Application.DoEvents()
+    End Sub
+
     Public Function Rows(grc As DevExpress.XtraGrid.GridControl) As DataView
         Return CType(If(TypeOf grc.DataSource Is DataTable, CType(grc.DataSource, DataTable).DefaultView, grc.DataSource), DataView)
     End Function

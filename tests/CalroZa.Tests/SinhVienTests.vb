@@ -38,16 +38,21 @@ Public Class SinhVienTests
         f.chkNgay_sinh.Checked = True
         Run(f, "cmdCreate_Click")
         Assert.AreEqual({"SV00112052003", ""}, Rows(f.grcDanhSach).Cast(Of DataRowView).Select(Function(r) r("Mat_khau_moi").ToString).ToArray())
-        f.chkNgay_sinh.Checked = False
-        Rows(f.grcDanhSach)(1)("Active") = True
-        Run(f, "cmdCreate_Click")
+        Tick(f.grcDanhSach, 1, "colActive")
+        f.cmdSave.Select()
         Run(f, "cmdSave_Click")
-        Assert.AreEqual("SV002", Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=2"))
+        Assert.AreEqual({"SV00112052003", ""}, {1, 2}.Select(Function(id) Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=@p0", id)).ToArray())
         Assert.AreEqual(True, Scalar("SELECT Active FROM STU_DanhSach WHERE ID_sv=2"))
-        Rows(f.grcDanhSach)(0)("Chon") = True
+        f.chkNgay_sinh.Checked = False
+        Run(f, "cmdCreate_Click")
+        Assert.AreEqual({"SV001", "SV002"}, Rows(f.grcDanhSach).Cast(Of DataRowView).Select(Function(r) r("Mat_khau_moi").ToString).ToArray())
+        f.trvLop.trvLop.SelectedNode = Node(f, 0, 0)
+        Tick(f.grcDanhSach, 0, "GridColumn2")
+        Tick(f.grcDanhSach, 2, "GridColumn2")
+        f.cmdReset.Select()
         Run(f, "cmdReset_Click")
-        Assert.AreEqual("Reset mật khẩu cho 1 sinh viên thành công !", Messages.Last())
-        Assert.AreEqual("SV001", Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=1"))
+        Assert.AreEqual("Reset mật khẩu cho 2 sinh viên thành công !", Messages.Last())
+        Assert.AreEqual({"SV001", "", "SV003"}, {1, 2, 3}.Select(Function(id) Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=@p0", id)).ToArray())
         Assert.AreEqual("cuong@mail.test", Scalar("SELECT Email FROM STU_DanhSach WHERE ID_sv=1"))
     End Sub
 End Class
