@@ -47,9 +47,8 @@ Public Class TreeViewLop
             If Node.Level = 3 Then
                 XauTag = Split(Node.Tag.ToString(), "#")
                 ID_lops &= XauTag(3).ToString() & ","
-                ' Adds the department only when its text does not already occur anywhere in
-                ' ID_dts.
-                If ID_dts.IndexOf(XauTag(4).ToString()) < 0 Then
+                ' Adds the department only when it is not already one of the items of ID_dts.
+                If ("," & ID_dts).IndexOf("," & XauTag(4).ToString() & ",") < 0 Then
                     ID_dts &= XauTag(4).ToString() & ","
                 End If
             Else
@@ -89,10 +88,10 @@ Public Class TreeViewLop
                     mNien_khoa = dtLop.Rows(Idx)("Nien_khoa").ToString()
                     mTen_he = dtLop.Rows(Idx)("Ten_he").ToString()
                     mID_lop_list &= dtLop.Rows(Idx)("ID_lop").ToString() & ","
-                    ' Deduplicates departments by searching for "id," in the list. Example: rows
+                    ' Deduplicates departments by searching for ",id," in ",list". Example: rows
                     ' with ID_lop 5 and 7, both with ID_dt 2, give "5,7" and "2" once the trailing
                     ' commas are trimmed.
-                    If (InStr(mID_dt_list, dtLop.Rows(Idx)("ID_dt").ToString() & ",") <= 0) Then
+                    If (InStr("," & mID_dt_list, "," & dtLop.Rows(Idx)("ID_dt").ToString() & ",") <= 0) Then
                         mID_dt_list &= dtLop.Rows(Idx)("ID_dt").ToString() & ","
                     End If
                 End If
@@ -117,7 +116,7 @@ Public Class TreeViewLop
                     mNien_khoa = dtLop.Rows(Idx)("Nien_khoa").ToString()
                     mTen_he = dtLop.Rows(Idx)("Ten_he").ToString()
                     mID_lop_list &= dtLop.Rows(Idx)("ID_lop").ToString() & ","
-                    If (InStr(mID_dt_list, dtLop.Rows(Idx)("ID_dt").ToString() & ",") <= 0) Then
+                    If (InStr("," & mID_dt_list, "," & dtLop.Rows(Idx)("ID_dt").ToString() & ",") <= 0) Then
                         mID_dt_list &= dtLop.Rows(Idx)("ID_dt").ToString() & ","
                     End If
                 End If

@@ -40,6 +40,7 @@ Public Class frmESS_Dialog
     Private Sub frmESS_Dialog_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim br As Brush = New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Width, Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(br, 0, 0, Width, Height)
+        br.Dispose()
     End Sub
 
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click

@@ -217,7 +217,7 @@ Partial Class frmESS_TraCuuDiem
         'GridColumn5
         '
         Me.GridColumn5.Caption = "CreateDate"
-        Me.GridColumn5.DisplayFormat.FormatString = "dd/MM/yyyy hh:mm:ss"
+        Me.GridColumn5.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         Me.GridColumn5.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.GridColumn5.FieldName = "CreateDate"
         Me.GridColumn5.Name = "GridColumn5"
@@ -235,7 +235,7 @@ Partial Class frmESS_TraCuuDiem
         'GridColumn7
         '
         Me.GridColumn7.Caption = "ModifyDate"
-        Me.GridColumn7.DisplayFormat.FormatString = "dd/MM/yyyy hh:mm:ss"
+        Me.GridColumn7.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         Me.GridColumn7.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.GridColumn7.FieldName = "ModifyDate"
         Me.GridColumn7.Name = "GridColumn7"
@@ -299,7 +299,7 @@ Partial Class frmESS_TraCuuDiem
         'GridColumn11
         '
         Me.GridColumn11.Caption = "CreateDate"
-        Me.GridColumn11.DisplayFormat.FormatString = "dd/MM/yyyy hh:mm:ss"
+        Me.GridColumn11.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         Me.GridColumn11.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.GridColumn11.FieldName = "CreateDate"
         Me.GridColumn11.Name = "GridColumn11"
@@ -317,7 +317,7 @@ Partial Class frmESS_TraCuuDiem
         'GridColumn13
         '
         Me.GridColumn13.Caption = "ModifyDate"
-        Me.GridColumn13.DisplayFormat.FormatString = "dd/MM/yyyy hh:mm:ss"
+        Me.GridColumn13.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         Me.GridColumn13.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.GridColumn13.FieldName = "ModifyDate"
         Me.GridColumn13.Name = "GridColumn13"

@@ -41,9 +41,14 @@ Public Class frmESS_TraCuuDiem
 
             Else
                 txtThong_tin.Text = "KHÔNG TÌM THẤY SINH VIÊN NÀO CÓ MÃ " & txtMa_sv.Text & " TRONG HỆ THỐNG!"
+                ' The grades of a student found before are not left under this message.
+                mID_sv = 0
+                grcDiem.DataSource = Nothing
+                grcDiemPhanMon.DataSource = Nothing
+                grcDiemPhanThi.DataSource = Nothing
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -87,7 +92,7 @@ Public Class frmESS_TraCuuDiem
                 grcDiemPhanThi.DataSource = DtDiemThanhPhanThi
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub

@@ -45,6 +45,7 @@ Public Class frmESS_Users
     Private Sub frmESS_Users_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim br As Brush = New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Width, Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(br, 0, 0, Width, Height)
+        br.Dispose()
     End Sub
 
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click

@@ -35,6 +35,7 @@ Public Class frmESS_UsersList
         ' whole form.
         br = New System.Drawing.Drawing2D.LinearGradientBrush(New System.Drawing.Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(br, 0, 0, Me.Width, Me.Height)
+        br.Dispose()
     End Sub
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Try
@@ -43,6 +44,7 @@ Public Class frmESS_UsersList
             ' user here is whatever HienThi_ESSdata last built.
             frm.Tag = 0
             frm.ShowDialog()
+            frm.Dispose()
             Call HienThi_ESSdata()
         Catch ex As Exception
             Throw ex
@@ -60,6 +62,7 @@ Public Class frmESS_UsersList
             Dim frm As New frmESS_Users(user, 0)
             frm.Tag = 1
             frm.ShowDialog()
+            frm.Dispose()
             Call HienThi_ESSdata()
 
         Catch ex As Exception
@@ -68,16 +71,21 @@ Public Class frmESS_UsersList
     End Sub
 
     Private Sub cmdGan_quyen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGan_vai_tro.Click
-        ' The grid is not reloaded after this dialog or the class dialog closes.
+        ' The grid is not reloaded after this dialog or the class dialog closes; with no focused
+        ' row neither opens.
+        If grvDanhSach.GetFocusedDataRow Is Nothing Then Exit Sub
         user = New Users_Bussines(grvDanhSach.GetFocusedDataRow("UserID"))
         Dim frm As New frmESS_UsersGanVaiTro(user, 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub cmdGan_lop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGan_lop.Click
+        If grvDanhSach.GetFocusedDataRow Is Nothing Then Exit Sub
         user = New Users_Bussines(grvDanhSach.GetFocusedDataRow("UserID"))
         Dim frm As New frmESS_VaiTroGanLop(user, 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub cmdXoa_ESSClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Try
@@ -122,6 +130,7 @@ Public Class frmESS_UsersList
                 Dim frm As New frmESS_UsersCoVanHocTap
                 ' Passes the focused row's login name and full name to the advisor dialog.
                 frm.ShowDialog(grvDanhSach.GetFocusedDataRow("UserName"), grvDanhSach.GetFocusedDataRow("FullName"))
+                frm.Dispose()
             End If
         Catch ex As Exception
             Throw ex
@@ -161,5 +170,6 @@ Public Class frmESS_UsersList
         ' Opens the per-advisor student list without passing the focused row.
         Dim frm As New frmESS_UsersCoVanHocTap_List
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class

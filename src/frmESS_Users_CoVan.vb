@@ -25,6 +25,7 @@ Public Class frmESS_Users_CoVan
         ' gBgColor2 at the bottom.
         Dim brush As Brush = New LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90.0F)
         e.Graphics.FillRectangle(brush, 0, 0, Me.Width, Me.Height)
+        brush.Dispose()
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -39,7 +40,7 @@ Public Class frmESS_Users_CoVan
             Dim UserID As Integer = CInt(grvDanhSach.GetFocusedDataRow.Item("UserID"))
             Dim ID_cb As Integer = CInt(grvDanhSachLop.GetFocusedDataRow.Item("ID_cb"))
 
-            Dim dt As DataTable = clsDM.DanhMuc_Load("SELECT ID_cb FROM PLAN_GiaoVien WHERE Ma_cb='" & grvDanhSach.GetFocusedDataRow.Item("UserName").ToString().Replace("'", "''") & "' AND ID_cb=" & ID_cb)
+            Dim dt As DataTable = clsDM.DanhMuc_Load("SELECT ID_cb FROM PLAN_GiaoVien WHERE Ma_cb='" & grvDanhSach.GetFocusedDataRow.Item("UserName").ToString().Replace("'", "''") & "' AND ID_cb<>" & ID_cb)
             If (dt.Rows.Count > 0) Then
                 Thongbao("Tên đăng nhập của Người dùng bạn chọn cùng tên với Mã CB của một Giảng viên khác, bạn không thể đồng bộ tên đăng nhập của Người dùng này.", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                 Exit Sub
@@ -105,7 +106,8 @@ Public Class frmESS_Users_CoVan
     Private Sub chkView_CoVan_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkView_CoVan.CheckedChanged
         Dim dv As DataView
         Try
-            If grvDanhSach.RowCount = 0 Then Exit Sub
+            ' Only an unloaded list is left alone: an empty filtered one must still be cleared.
+            If grcDanhSach.DataSource Is Nothing Then Exit Sub
             dv = CType(grcDanhSach.DataSource, DataView)
             If chkView_CoVan.Checked Then
                 ' This filter relies on Co_Van being the bit column built in HienThi_ESSdata.
@@ -131,6 +133,7 @@ Public Class frmESS_Users_CoVan
             If grvDanhSach.GetFocusedDataRow Is Nothing = False Then
                 Dim fGanCVHT As New frmESS_UsersCoVanHocTap
                 fGanCVHT.ShowDialog(CStr(grvDanhSach.GetFocusedDataRow.Item("UserName")), CStr(grvDanhSach.GetFocusedDataRow.Item("FullName")))
+                fGanCVHT.Dispose()
             End If
         Catch ex As Exception
             Throw ex
@@ -142,6 +145,7 @@ Public Class frmESS_Users_CoVan
             If grvDanhSach.RowCount = 0 Then Exit Sub
             Dim frmCoVanLop As New frmESS_Users_CoVan_Lop
             frmCoVanLop.ShowDialog()
+            frmCoVanLop.Dispose()
         Catch ex As Exception
             Throw ex
         End Try

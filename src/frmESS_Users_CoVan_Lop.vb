@@ -11,6 +11,7 @@ Public Class frmESS_Users_CoVan_Lop
         ' Fills the whole form with a vertical gradient from gBgColor1 to gBgColor2.
         Dim mySolidBrush As System.Drawing.Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(mySolidBrush, 0, 0, Me.Width, Me.Height)
+        mySolidBrush.Dispose()
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()

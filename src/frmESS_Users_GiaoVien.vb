@@ -9,6 +9,7 @@ Public Class frmESS_Users_GiaoVien
         Dim gbr As Brush
         gbr = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(gbr, 0, 0, Me.Width, Me.Height)
+        gbr.Dispose()
     End Sub
 
 

@@ -48,6 +48,7 @@ Public Class frmKhoa_MonNhapDiem
     Private Sub frmKhoa_MonNhapDiem_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim b As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New System.Drawing.Rectangle(0, 0, Width, Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(b, 0, 0, Width, Height)
+        b.Dispose()
     End Sub
 
     Private Sub cmbID_khoa_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbID_khoa.SelectedIndexChanged
@@ -102,7 +103,7 @@ Public Class frmKhoa_MonNhapDiem
             grcMonHoc_DaChon.DataSource = dt_monChon.DefaultView
             lblSoMon.Text = dt_monChon.DefaultView.Count
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -156,7 +157,7 @@ Public Class frmKhoa_MonNhapDiem
             grcMonHoc_DaChon.DataSource = dt_monChon.DefaultView
             lblSoMon.Text = dt_monChon.DefaultView.Count
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 End Class

@@ -14,6 +14,7 @@ Public Class frmTELVILIO_UserSinhVien
     Private Sub frmTELVILIO_UserSinhVien_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim br As Brush = New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Width, Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(br, 0, 0, Width, Height)
+        br.Dispose()
     End Sub
 
     Private Sub trvLop_Select() Handles trvLop.TreeNodeSelected_
@@ -146,18 +147,23 @@ Public Class frmTELVILIO_UserSinhVien
             Dim JSONPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location.ToString()) & "\" & "Newtonsoft.Json.dll"
             If Not IO.File.Exists(JSONPath) Then '' chưa có tải từ ftp về
                 Dim wc As New System.Net.WebClient()
-                wc.Credentials = New System.Net.NetworkCredential("ftpuser", "<FTP_PASSWORD>")
+                wc.Credentials = New System.Net.NetworkCredential(System.Configuration.ConfigurationManager.AppSettings("UserFTP_Json"), System.Configuration.ConfigurationManager.AppSettings("PassFTP_Json"))
 
                 Dim uriString As String = System.Configuration.ConfigurationManager.AppSettings("UrlFTP_Json")
 
                 Dim bytes() As Byte = wc.DownloadData(uriString)
+                ' Only the library whose SHA-256 the SHA256_Json setting gives is saved.
+                If BitConverter.ToString(System.Security.Cryptography.SHA256.Create().ComputeHash(bytes)).Replace("-", "") <> System.Configuration.ConfigurationManager.AppSettings("SHA256_Json") Then Exit Sub
                 Try
                     ' Try to save file to specified path
-                    Dim fstr As IO.FileStream = IO.File.Create(JSONPath)
-                    fstr.Write(bytes, 0, bytes.Length)
-                    fstr.Close()
+                    Using fstr As IO.FileStream = IO.File.Create(JSONPath)
+                        fstr.Write(bytes, 0, bytes.Length)
+                        fstr.Close()
+                    End Using
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    ' A partly written library is not left to be taken for the whole one.
+                    IO.File.Delete(JSONPath)
                     Exit Sub
                 End Try
             End If

@@ -56,7 +56,7 @@ Public Class CatalogueTests
     End Sub
 
     <Test>
-    Public Sub KhoaMonNhapDiem_MovesTickedSubjectsToTheFacultyAndBack()
+    Public Sub KhoaMonNhapDiem_MovesTickedSubjectsToTheFacultyAndBack_AndReportsAFailedMove()
         Dim f = Open(New frmKhoa_MonNhapDiem)
         Assert.AreEqual(2, f.cmbID_khoa.Items.Count)
         f.cmbID_khoa.SelectedValue = 1
@@ -70,6 +70,15 @@ Public Class CatalogueTests
         Run(f, "cmdDel_Click")
         Assert.AreEqual("0", Field(Of Label)(f, "_lblSoMon").Text)
         Assert.AreEqual(0, Scalar("SELECT COUNT(*) FROM MARK_MonHoc WHERE ID_khoa_nhap_diem=1"))
+        Rows(f.grcMonHoc)(0)("Chon") = True
+        Run(f, "cmdAdd_Click")
+        f.cmbID_khoa.Select()
+        Run(f, "frmKhoa_MonNhapDiem_KeyDown", f, New KeyEventArgs(Keys.Delete))
+        Rows(f.grcMonHoc)(0)("Chon") = True
+        Run(f, "cmdAdd_Click")
+        Rows(f.grcMonHoc_DaChon)(0)("Chon") = True
+        Run(f, "cmdDel_Click")
+        Assert.AreEqual(2, Messages.Count)
     End Sub
 
     <Test>

@@ -31,6 +31,20 @@ Public Class SinhVienTests
     End Sub
 
     <Test>
+    Public Sub Tree_ListsEachDepartmentOfANode_AShorterIDAfterALongerOneToo()
+        ESSConnect.Connect.Execute("UPDATE STU_Lop SET ID_dt=12 WHERE ID_lop=1")
+        ESSConnect.Connect.Execute("UPDATE STU_Lop SET ID_chuyen_nganh=1 WHERE ID_lop=2")
+        Dim f = Open(New frmTELVILIO_UserSinhVien)
+        f.trvLop.trvLop.SelectedNode = Node(f, 0, 0)
+        Assert.AreEqual("12,2", f.trvLop.ID_dt_list)
+        f.trvLop.trvLop.SelectedNode = Node(f, 0, 0, 0)
+        Assert.AreEqual("12,2", f.trvLop.ID_dt_list)
+        Dim lops As String = "", dts As String = ""
+        f.trvLop.Get_ID_lops(Node(f, 0, 0), lops, dts)
+        Assert.AreEqual("12,2,", dts)
+    End Sub
+
+    <Test>
     Public Sub Passwords_AreMadeSavedAndReset()
         Dim f = Open(New frmTELVILIO_UserSinhVien)
         f.trvLop.trvLop.SelectedNode = Node(f, 0, 0, 0, 0)

@@ -25,6 +25,9 @@ Public Class UsersTests
         Run(f, "cmdXoa_ESSClick")
         Assert.AreEqual(2, f.grvDanhSach.RowCount)
         Assert.AreEqual(0, Scalar("SELECT COUNT(*) FROM SYS_NguoiDung WHERE UserName='gv02'"))
+        Rows(f.grcDanhSach).RowFilter = "1=0"
+        Assert.DoesNotThrow(Sub() Run(f, "cmdGan_quyen_Click"))
+        Assert.DoesNotThrow(Sub() Run(f, "cmdGan_lop_Click"))
     End Sub
 
     <Test>
