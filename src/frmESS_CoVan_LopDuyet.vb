@@ -3,11 +3,11 @@ Imports ESS.Bussines
 Public Class frmESS_CoVan_LopDuyet
     Dim clsDM As DanhMuc_Bussines = New DanhMuc_Bussines()
 
-    Private Sub frmESS_UsersList_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmESS_CoVan_LopDuyet_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         HienThi_ESSdata()
     End Sub
 
-    Private Sub frmESS_UsersList_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub frmESS_CoVan_LopDuyet_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' The 90 degree angle makes the gradient run top to bottom over the whole form.
         Dim brush As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90.0F)
         e.Graphics.FillRectangle(brush, 0, 0, Me.Width, Me.Height)

@@ -16,11 +16,11 @@ Public Class frmESS_Users_CoVan
 #End Region
 
 #Region "Events of the Form"
-    Private Sub frmESS_UsersList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmESS_Users_CoVan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         HienThi_ESSdata()
     End Sub
 
-    Private Sub frmESS_UsersList_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub frmESS_Users_CoVan_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' The 90-degree angle makes the gradient run vertically, from gBgColor1 at the top to
         ' gBgColor2 at the bottom.
         Dim brush As Brush = New LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90.0F)

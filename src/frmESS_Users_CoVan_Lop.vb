@@ -3,11 +3,11 @@ Imports ESS.Bussines
 
 Public Class frmESS_Users_CoVan_Lop
     Private clsDM As New DanhMuc_Bussines
-    Private Sub frmESS_UsersList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmESS_Users_CoVan_Lop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         HienThi_ESSdata()
     End Sub
-    Private Sub frmESS_UsersList_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
+    Private Sub frmESS_Users_CoVan_Lop_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
         ' Fills the whole form with a vertical gradient from gBgColor1 to gBgColor2.
         Dim mySolidBrush As System.Drawing.Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(mySolidBrush, 0, 0, Me.Width, Me.Height)

@@ -2,10 +2,10 @@ Imports ESS.Bussines
 Imports DevExpress.XtraEditors
 Public Class frmESS_Users_GiaoVien
     Private clsDM As New DanhMuc_Bussines
-    Private Sub frmESS_UsersList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmESS_Users_GiaoVien_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         HienThi_ESSdata()
     End Sub
-    Private Sub frmESS_UsersList_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+    Private Sub frmESS_Users_GiaoVien_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim gbr As Brush
         gbr = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
         e.Graphics.FillRectangle(gbr, 0, 0, Me.Width, Me.Height)
