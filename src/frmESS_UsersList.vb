@@ -87,7 +87,7 @@ Public Class frmESS_UsersList
         frm.ShowDialog()
         frm.Dispose()
     End Sub
-    Private Sub cmdXoa_ESSClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Try
             Dim dv As DataView
             dv = grvDanhSach.DataSource
@@ -96,20 +96,20 @@ Public Class frmESS_UsersList
                 Exit Sub
             End If
             user = New Users_Bussines(grvDanhSach.GetFocusedDataRow("UserID"))
-            Dim UseID As Integer = grvDanhSach.GetFocusedDataRow("UserID")
+            Dim UserID As Integer = grvDanhSach.GetFocusedDataRow("UserID")
             ' Both blocking checks run only after the user confirms. A class assignment is checked
             ' before a role assignment, and either one stops the delete with its own message.
             If Thongbao("Bãn có chắc chắn muốn xóa người dùng " + grvDanhSach.GetFocusedDataRow("UserName") + " không ?", MsgBoxStyle.OkCancel, "Thông báo", ContentAlignment.MiddleCenter) = MsgBoxResult.Ok Then
-                If user.KiemTra_UserLop(UseID) = True Then
+                If user.KiemTra_UserLop(UserID) = True Then
                     Thongbao("User này đã được gán lớp rồi không xóa được", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                     Exit Sub
                 End If
-                If user.KiemTra_UserVaiTro(UseID) = True Then
+                If user.KiemTra_UserVaiTro(UserID) = True Then
                     Thongbao("User này đã được gán vai trò rồi không xóa được", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                     Exit Sub
                 End If
                 ' The reload that follows also replaces user with the logged-in user's object.
-                user.Xoa_ESSUsers(UseID)
+                user.Xoa_ESSUsers(UserID)
                 user.Remove(0)
                 Call HienThi_ESSdata()
             End If
