@@ -53,9 +53,8 @@ Public Class frmESS_TraCuuDiem
     End Sub
 
     Private Sub txtMa_sv_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMa_sv.KeyPress
-        ' Character 13 is Enter, so pressing Enter in the code box runs the same search as the
-        ' button.
-        If Asc(e.KeyChar) = 13 Then
+        ' Pressing Enter in the code box runs the same search as the button.
+        If e.KeyChar = ControlChars.Cr Then
             btnTim_kiem_Click(btnTim_kiem, e)
         End If
     End Sub

@@ -1,5 +1,5 @@
-' Adds (Tag 0) or edits (Tag 1) a user's row of SYS_NguoiDung. A new user takes the faculty,
-' department and room of the user object that it is opened with.
+' Adds (Tag LoaiSuKien.Them) or edits (Tag LoaiSuKien.Sua) a user's row of SYS_NguoiDung. A new
+' user takes the faculty, department and room of the user object that it is opened with.
 Imports DevExpress.XtraEditors
 Imports ESS.Bussines
 Imports ESS.Objects
@@ -33,8 +33,8 @@ Public Class frmESS_Users
     End Sub
 
     Private Sub frmESS_Users_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Text = If(Tag = 0, "Thêm người dùng", "Sửa người dùng")
-        If Tag = 1 Then
+        Text = If(Tag = LoaiSuKien.Them, "Thêm người dùng", "Sửa người dùng")
+        If Tag = LoaiSuKien.Sua Then
             txtUserName.Text = mUser.UserName
             txtFullName.Text = mUser.FullName
             txtUserGroup.Text = mUser.UserGroup
@@ -53,7 +53,7 @@ Public Class frmESS_Users
             Thongbao("Bạn hãy nhập tên đăng nhập", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             Exit Sub
         End If
-        If Tag = 0 Then
+        If Tag = LoaiSuKien.Them Then
             clsDM.Execute("INSERT INTO SYS_NguoiDung (UserName, FullName, UserGroup, Active, ID_khoa, ID_Bomon, ID_phong) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)",
                           txtUserName.Text.Trim, txtFullName.Text, txtUserGroup.Text, chkActive.Checked, mUser.ID_khoa, mUser.ID_Bomon, mUser.ID_phong)
         Else

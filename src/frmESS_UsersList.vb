@@ -40,9 +40,9 @@ Public Class frmESS_UsersList
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Try
             Dim frm As New frmESS_Users(user)
-            ' Tag 0 here and 1 in cmdEdit_Click tell apart the two ways frmESS_Users is opened;
+            ' Them here and Sua in cmdEdit_Click tell apart the two ways frmESS_Users is opened;
             ' user here is whatever HienThi_ESSdata last built.
-            frm.Tag = 0
+            frm.Tag = LoaiSuKien.Them
             frm.ShowDialog()
             frm.Dispose()
             Call HienThi_ESSdata()
@@ -60,7 +60,7 @@ Public Class frmESS_UsersList
             'Cập nhật một bản ghi
             user = New Users_Bussines(grvDanhSach.GetFocusedDataRow("UserID"))
             Dim frm As New frmESS_Users(user, 0)
-            frm.Tag = 1
+            frm.Tag = LoaiSuKien.Sua
             frm.ShowDialog()
             frm.Dispose()
             Call HienThi_ESSdata()
