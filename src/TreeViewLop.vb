@@ -39,17 +39,17 @@ Public Class TreeViewLop
         Dim XauTag() As String
         If Parent.Level = 3 Then
             XauTag = Split(Parent.Tag.ToString(), "#")
-            ID_lops = XauTag(3).ToString() & ","
-            ID_dts &= XauTag(4).ToString() & ","
+            ID_lops = XauTag(3) & ","
+            ID_dts &= XauTag(4) & ","
         End If
         For Each Node As TreeNode In Parent.Nodes
             'Tim CK khoa hoc 
             If Node.Level = 3 Then
                 XauTag = Split(Node.Tag.ToString(), "#")
-                ID_lops &= XauTag(3).ToString() & ","
+                ID_lops &= XauTag(3) & ","
                 ' Adds the department only when it is not already one of the items of ID_dts.
-                If ("," & ID_dts).IndexOf("," & XauTag(4).ToString() & ",") < 0 Then
-                    ID_dts &= XauTag(4).ToString() & ","
+                If ("," & ID_dts).IndexOf("," & XauTag(4) & ",") < 0 Then
+                    ID_dts &= XauTag(4) & ","
                 End If
             Else
                 ' Levels 0 to 2 recurse, so a programme node gathers every class beneath all its
@@ -130,10 +130,10 @@ Public Class TreeViewLop
         Else
             ' Class node: the two IDs come straight from the tag; the lookup by ID_lop fills the
             ' names and the remaining identifiers, and mTen_lop is set nowhere else.
-            mID_lop_list = XauTag(3).ToString()
-            mID_dt_list = XauTag(4).ToString()
+            mID_lop_list = XauTag(3)
+            mID_dt_list = XauTag(4)
             For Idx As Integer = 0 To dtLop.Rows.Count - 1
-                If (dtLop.Rows(Idx)("ID_lop").ToString() = XauTag(3).ToString()) Then
+                If (dtLop.Rows(Idx)("ID_lop").ToString() = XauTag(3)) Then
                     mNien_khoa = dtLop.Rows(Idx)("Nien_khoa").ToString()
                     mID_he = dtLop.Rows(Idx)("ID_he").ToString()
                     mTen_he = dtLop.Rows(Idx)("Ten_he").ToString()

@@ -157,7 +157,6 @@ Public Class frmESS_UsersList
                 Exit Sub
             End If
             Dim objEc As New ESSUtility.ExportCommon()
-            Dim Tieude As String = ""
             objEc.ExportFromDevGridViewToExcel(grvDanhSach, Nothing, 1, 1, "Arial", 10)
         Catch ex As Exception
             Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)

@@ -37,7 +37,6 @@ Public Class frmESS_Users_CoVan
             End If
 
             ' Gan du lieu đồng bộ SM ACC
-            Dim UserID As Integer = CInt(grvDanhSach.GetFocusedDataRow.Item("UserID"))
             Dim ID_cb As Integer = CInt(grvDanhSachLop.GetFocusedDataRow.Item("ID_cb"))
 
             Dim dt As DataTable = clsDM.DanhMuc_Load("SELECT ID_cb FROM PLAN_GiaoVien WHERE Ma_cb='" & grvDanhSach.GetFocusedDataRow.Item("UserName").ToString().Replace("'", "''") & "' AND ID_cb<>" & ID_cb)

@@ -21,7 +21,6 @@ Public Class frmESS_Users_GiaoVien
                 Thongbao("Bạn hãy chọn Người dùng và Giảng viên để đồng bộ Tên đăng nhập", MsgBoxStyle.Information, "Thông báo", System.Drawing.ContentAlignment.MiddleCenter)
                 Exit Sub
             End If
-            Dim userid As Integer = CType(grvDanhSach.GetFocusedDataRow()("UserID"), Integer)
             Dim cb_id As Integer = CType(grvDanhSachGV.GetFocusedDataRow()("ID_cb"), Integer)
             ' The duplicate check skips the chosen lecturer itself, so setting a lecturer's staff
             ' code again to the same login name is allowed. Quotes are doubled so that a name like

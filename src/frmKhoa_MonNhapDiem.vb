@@ -18,8 +18,6 @@ Public Class frmKhoa_MonNhapDiem
     Private Sub frmKhoa_MonNhapDiem_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Dim Sql As String
         Dim dt As DataTable
-        Dim dt_mon As DataTable
-        Dim dt_monChon As DataTable
 
         dt = clsDM.LoadDanhMuc("SELECT ID_khoa,Ten_khoa FROM STU_KHOA ORDER BY Ten_khoa")
         FillCombo(cmbID_khoa, dt)
@@ -31,11 +29,9 @@ Public Class frmKhoa_MonNhapDiem
         For i As Integer = 0 To dv_mon.Count - 1
             dv_mon(i).Item("Chon") = False
         Next
-        dt_mon = New DataTable
-        dt_monChon = New DataTable
         ' Each grid gets its own copy, so ticks and filters in one list do not show in the other.
-        dt_mon = dv_mon.Table.Copy
-        dt_monChon = dv_mon.Table.Copy
+        Dim dt_mon As DataTable = dv_mon.Table.Copy
+        Dim dt_monChon As DataTable = dv_mon.Table.Copy
         ' A value of 0 marks a subject that no faculty enters grades for; removing a subject
         ' writes 0 back.
         dt_mon.DefaultView.RowFilter = "ID_khoa_nhap_diem=0"
@@ -57,10 +53,8 @@ Public Class frmKhoa_MonNhapDiem
             ' Ignores selection changes made before Load has finished.
             If Loader = False Then Return
             If cmbID_khoa.Text.Trim <> "" Then
-                Dim dt_mon As New DataTable
-                Dim dt_monChon As New DataTable
-                dt_mon = dv_mon.Table.Copy
-                dt_monChon = dv_mon.Table.Copy
+                Dim dt_mon As DataTable = dv_mon.Table.Copy
+                Dim dt_monChon As DataTable = dv_mon.Table.Copy
                 dt_mon.DefaultView.RowFilter = "ID_khoa_nhap_diem=0"
                 grcMonHoc.DataSource = dt_mon.DefaultView
                 dt_monChon.DefaultView.RowFilter = "ID_khoa_nhap_diem=" & cmbID_khoa.SelectedValue
@@ -91,12 +85,10 @@ Public Class frmKhoa_MonNhapDiem
             ' Clears the lookup filter. The copies below take every row either way, since Copy
             ' ignores the view.
             dv_mon.RowFilter = "1=1"
-            Dim dt_mon As New DataTable
-            Dim dt_monChon As New DataTable
             ' Rebuilding from dv_mon, where Chon stays False, clears every tick in both lists
             ' after each move.
-            dt_mon = dv_mon.Table.Copy
-            dt_monChon = dv_mon.Table.Copy
+            Dim dt_mon As DataTable = dv_mon.Table.Copy
+            Dim dt_monChon As DataTable = dv_mon.Table.Copy
             dt_mon.DefaultView.RowFilter = "ID_khoa_nhap_diem=0"
             grcMonHoc.DataSource = dt_mon.DefaultView
             dt_monChon.DefaultView.RowFilter = "ID_khoa_nhap_diem=" & cmbID_khoa.SelectedValue
@@ -147,10 +139,8 @@ Public Class frmKhoa_MonNhapDiem
 
             Next
             dv_mon.RowFilter = "1=1"
-            Dim dt_mon As New DataTable
-            Dim dt_monChon As New DataTable
-            dt_mon = dv_mon.Table.Copy
-            dt_monChon = dv_mon.Table.Copy
+            Dim dt_mon As DataTable = dv_mon.Table.Copy
+            Dim dt_monChon As DataTable = dv_mon.Table.Copy
             dt_mon.DefaultView.RowFilter = "ID_khoa_nhap_diem=0"
             grcMonHoc.DataSource = dt_mon.DefaultView
             dt_monChon.DefaultView.RowFilter = "ID_khoa_nhap_diem=" & cmbID_khoa.SelectedValue

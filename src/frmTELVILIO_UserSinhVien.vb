@@ -124,7 +124,7 @@ Public Class frmTELVILIO_UserSinhVien
                 objID.Name = Ho_ten
                 Dim body As String = Newtonsoft.Json.JsonConvert.SerializeObject(objID)
                 Dim url As String
-                Dim st As Object
+                Dim st As String
                 If isChangePASS = True Then ' đổi pass
                     url = gUrlSSO_ChangerPass
                     st = Send_API(url, body, "application/json;charset=UTF-8", "PUT")
@@ -144,7 +144,7 @@ Public Class frmTELVILIO_UserSinhVien
     Private Sub CheckLibraryJson()
         '' cần check thư viện Newtonsoft.Json
         Try
-            Dim JSONPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location.ToString()) & "\" & "Newtonsoft.Json.dll"
+            Dim JSONPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location) & "\" & "Newtonsoft.Json.dll"
             If Not IO.File.Exists(JSONPath) Then '' chưa có tải từ ftp về
                 Dim wc As New System.Net.WebClient()
                 wc.Credentials = New System.Net.NetworkCredential(System.Configuration.ConfigurationManager.AppSettings("UserFTP_Json"), System.Configuration.ConfigurationManager.AppSettings("PassFTP_Json"))
