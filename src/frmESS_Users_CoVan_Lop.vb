@@ -9,9 +9,9 @@ Public Class frmESS_Users_CoVan_Lop
     End Sub
     Private Sub frmESS_Users_CoVan_Lop_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
         ' Fills the whole form with a vertical gradient from gBgColor1 to gBgColor2.
-        Dim mySolidBrush As System.Drawing.Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
-        e.Graphics.FillRectangle(mySolidBrush, 0, 0, Me.Width, Me.Height)
-        mySolidBrush.Dispose()
+        Dim brush As System.Drawing.Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
+        e.Graphics.FillRectangle(brush, 0, 0, Me.Width, Me.Height)
+        brush.Dispose()
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
@@ -31,10 +31,10 @@ Public Class frmESS_Users_CoVan_Lop
                                       + "LEFT JOIN  STU_He h ON d.ID_he=h.ID_he " _
                                       + "LEFT JOIN STU_ChuyenNganh cn ON d.ID_chuyen_nganh=cn.ID_chuyen_nganh " _
                                       + "WHERE a.UserName <>''"
-            Dim dt As DataView = clsDM.LoadDanhMuc(strSQL).DefaultView
+            Dim dv As DataView = clsDM.LoadDanhMuc(strSQL).DefaultView
             ' Grid columns bind by FieldName, so renaming a selected column leaves its grid column
             ' empty.
-            grcDanhSachLop.DataSource = dt
+            grcDanhSachLop.DataSource = dv
         Catch ex As Exception
             Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try

@@ -55,8 +55,8 @@ Public Class frmESS_Users_GiaoVien
             " STU_Khoa ON SYS_NguoiDung.ID_khoa = STU_Khoa.ID_khoa LEFT OUTER JOIN " & _
             " PLAN_BoMon ON SYS_NguoiDung.ID_Bomon = PLAN_BoMon.ID_bm " & _
             " WHERE(1 = 1)"
-            Dim dt As DataView = clsDM.LoadDanhMuc(sSQL).DefaultView
-            grcDanhSach.DataSource = dt
+            Dim dv As DataView = clsDM.LoadDanhMuc(sSQL).DefaultView
+            grcDanhSach.DataSource = dv
             '--- Du lieu DM Giang vien
             Dim sSQL_GV As String = ""
             sSQL_GV = "SELECT  gv.*,gt.gioi_tinh" & _
@@ -74,8 +74,8 @@ Public Class frmESS_Users_GiaoVien
                         " PLAN_HocVi hv ON gv.ID_hoc_vi = hv.ID_hoc_vi " & _
             " LEFT JOIN  PLAN_BoMon ON gv.ID_bm = PLAN_BoMon.ID_bm"
 
-            Dim dt_GV As DataView = clsDM.LoadDanhMuc(sSQL_GV).DefaultView
-            grcDanhSachGV.DataSource = dt_GV
+            Dim dv_GV As DataView = clsDM.LoadDanhMuc(sSQL_GV).DefaultView
+            grcDanhSachGV.DataSource = dv_GV
         Catch ex As Exception
             ' Load errors are only shown as a message. If the lecturer query fails, the user grid
             ' keeps its new data and the lecturer grid keeps its old data.
