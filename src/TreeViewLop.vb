@@ -148,7 +148,7 @@ Public Class TreeViewLop
     End Sub
 
     ''' <summary>
-    ''' Loads the classes for the IDs in gobjUser.LopAaccess and rebuilds the tree; it must run
+    ''' Loads the classes for the IDs in gobjUser.LopAccess and rebuilds the tree; it must run
     ''' before any selection because AfterSelect searches the table it loads.
     ''' </summary>
     Public Sub HienThi_TELVILIOTreeView()
@@ -159,8 +159,8 @@ Public Class TreeViewLop
             Dim Lop_list As String = "0"
             ' Builds "0" followed by each ID, e.g. access to 12 and 15 gives "0,12,15", so the
             ' list is never empty.
-            For k As Integer = 0 To gobjUser.LopAaccess.Count - 1
-                Lop_list &= "," & gobjUser.LopAaccess(k).ToString()
+            For k As Integer = 0 To gobjUser.LopAccess.Count - 1
+                Lop_list &= "," & gobjUser.LopAccess(k).ToString()
             Next
 
             Dim objLopBus As New Lop_Bussines(Lop_list, -1, -1, -1)

@@ -1,4 +1,4 @@
-' Gives a user classes (SYS_NguoiDungLop); the start reads them into gobjUser.LopAaccess.
+' Gives a user classes (SYS_NguoiDungLop); the start reads them into gobjUser.LopAccess.
 Imports ESS.Bussines
 
 Public Class frmESS_VaiTroGanLop

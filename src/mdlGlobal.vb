@@ -24,7 +24,7 @@ Module mdlGlobal
         If dt.Rows.Count = 0 Then Throw New ApplicationException("No user " & UserName)
         Dim obj As New ESSUsers With {.UserID = dt.Rows(0)("UserID"), .ID_khoa = dt.Rows(0)("ID_khoa"), .ID_Bomon = dt.Rows(0)("ID_Bomon"), .ID_phong = dt.Rows(0)("ID_phong"), .Active = dt.Rows(0)("Active")}
         For Each r As DataRow In ESSConnect.Connect.SelectTable("SELECT ID_lop FROM SYS_NguoiDungLop WHERE UserID=@p0", obj.UserID).Rows
-            obj.LopAaccess.Add(r("ID_lop"))
+            obj.LopAccess.Add(r("ID_lop"))
         Next
         Return obj
     End Function

@@ -10,6 +10,6 @@ Namespace Global.ESS.Objects
         Public Property ID_phong As Integer
         Public Property Active As Boolean
         ''' <summary>The IDs of the classes that the user is given (SYS_NguoiDungLop).</summary>
-        Public Property LopAaccess As New List(Of Integer)
+        Public Property LopAccess As New List(Of Integer)
     End Class
 End Namespace

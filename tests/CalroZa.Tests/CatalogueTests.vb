@@ -11,7 +11,7 @@ Public Class CatalogueTests
     <Test>
     Public Sub Start_LoadsTheUserOfTheSettingWithHisClasses()
         Dim u As ESS.Objects.ESSUsers = Load_gobjUser("admin")
-        Assert.AreEqual(New List(Of Integer) From {1, 2}, u.LopAaccess.OrderBy(Function(x) x).ToList())
+        Assert.AreEqual(New List(Of Integer) From {1, 2}, u.LopAccess.OrderBy(Function(x) x).ToList())
         Assert.Throws(Of ApplicationException)(Sub() Load_gobjUser("nobody"))
         Assert.AreEqual(7, Open(New frmMain).Controls(0).Controls.Count)
     End Sub

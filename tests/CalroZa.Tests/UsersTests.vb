@@ -42,7 +42,7 @@ Public Class UsersTests
         Rows(g.grcDanhSach).Cast(Of DataRowView).First(Function(r) r("ID_lop") = 1)("Chon") = False
         Rows(g.grcDanhSach).Cast(Of DataRowView).First(Function(r) r("ID_lop") = 3)("Chon") = True
         Run(g, "cmdSave_Click")
-        Assert.AreEqual(New List(Of Integer) From {2, 3}, Load_gobjUser("admin").LopAaccess.OrderBy(Function(x) x).ToList())
+        Assert.AreEqual(New List(Of Integer) From {2, 3}, Load_gobjUser("admin").LopAccess.OrderBy(Function(x) x).ToList())
     End Sub
 
     <Test>
