@@ -158,7 +158,6 @@ Public Class frmTELVILIO_UserSinhVien
                     ' Try to save file to specified path
                     Using fstr As IO.FileStream = IO.File.Create(JSONPath)
                         fstr.Write(bytes, 0, bytes.Length)
-                        fstr.Close()
                     End Using
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
