@@ -327,6 +327,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
             g.MultiSelect = OptionsSelection.MultiSelect
             g.DataSource = DataSource
+            ' Binding begins an edit on the current row; a grid view begins one only when the user edits a cell.
+            If DataSource IsNot Nothing Then g.BindingContext(DataSource).EndCurrentEdit()
             ' Mono's DataGridView leaves the current row unpainted when its data changes in code.
             mTable = table
         End Sub

@@ -46,17 +46,18 @@ Public Class SinhVienTests
 
     <Test>
     Public Sub Passwords_AreMadeSavedAndReset()
+        ESSConnect.Connect.Execute("UPDATE STU_DanhSach SET Active=false WHERE ID_sv=1")
         Dim f = Open(New frmTELVILIO_UserSinhVien)
         f.trvLop.trvLop.SelectedNode = Node(f, 0, 0, 0, 0)
+        f.chkAll.Checked = True
         f.chkMa_sv.Checked = True
         f.chkNgay_sinh.Checked = True
         Run(f, "cmdCreate_Click")
-        Assert.AreEqual({"SV00112052003", ""}, Rows(f.grcDanhSach).Cast(Of DataRowView).Select(Function(r) r("Mat_khau_moi").ToString).ToArray())
-        Tick(f.grcDanhSach, 1, "colActive")
-        f.cmdSave.Select()
+        Assert.AreEqual({"SV00112052003", "SV00201092003"}, Rows(f.grcDanhSach).Cast(Of DataRowView).Select(Function(r) r("Mat_khau_moi").ToString).ToArray())
+        ' With no click in the grid, Lưu saves the first row too.
         Run(f, "cmdSave_Click")
-        Assert.AreEqual({"SV00112052003", ""}, {1, 2}.Select(Function(id) Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=@p0", id)).ToArray())
-        Assert.AreEqual(True, Scalar("SELECT Active FROM STU_DanhSach WHERE ID_sv=2"))
+        Assert.AreEqual({"SV00112052003", "SV00201092003"}, {1, 2}.Select(Function(id) Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=@p0", id)).ToArray())
+        Assert.AreEqual(True, Scalar("SELECT Active FROM STU_DanhSach WHERE ID_sv=1"))
         f.chkNgay_sinh.Checked = False
         Run(f, "cmdCreate_Click")
         Assert.AreEqual({"SV001", "SV002"}, Rows(f.grcDanhSach).Cast(Of DataRowView).Select(Function(r) r("Mat_khau_moi").ToString).ToArray())
@@ -66,7 +67,7 @@ Public Class SinhVienTests
         f.cmdReset.Select()
         Run(f, "cmdReset_Click")
         Assert.AreEqual("Reset mật khẩu cho 2 sinh viên thành công !", Messages.Last())
-        Assert.AreEqual({"SV001", "", "SV003"}, {1, 2, 3}.Select(Function(id) Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=@p0", id)).ToArray())
+        Assert.AreEqual({"SV001", "SV00201092003", "SV003"}, {1, 2, 3}.Select(Function(id) Scalar("SELECT Mat_khau FROM STU_DanhSach WHERE ID_sv=@p0", id)).ToArray())
         Assert.AreEqual("cuong@mail.test", Scalar("SELECT Email FROM STU_DanhSach WHERE ID_sv=1"))
     End Sub
 End Class
